@@ -291,12 +291,12 @@ Friend Class FenVersion
             ' A margin of 30 px is kept. For example, a width of 700 with X at 300 gives a text
             ' box 370 wide.
             TexteFichier.Width = Me.Width - TexteFichier.Location.X - 30
-            FormBorderStyle = FormBorderStyle.SizableToolWindow
+            If FormBorderStyle <> FormBorderStyle.SizableToolWindow Then FormBorderStyle = FormBorderStyle.SizableToolWindow
 
         Else
             ' Fixe la largeur et empêche de redimensionner
             Width = TexteFichier.Location.X + 10
-            FormBorderStyle = FormBorderStyle.FixedDialog
+            If FormBorderStyle <> FormBorderStyle.FixedDialog Then FormBorderStyle = FormBorderStyle.FixedDialog
 
         End If
         ' Mémorise la largeur actuelle de la feuille
