@@ -651,8 +651,9 @@ End Sub
 Public Sub Fermeture()
 'Ferme la fenêtre d'affichage des images et revient à la fenêtre principale.-
 FenImage.Close()
-' Undoes one Sens step on NumVueSuite, which holds the next view rather than the one shown.
-NumVueSuite = NumVueSuite - Sens
+' Undoes one Sens step on NumVueSuite, which holds the next view rather than the one shown. A
+' pseudo-view is kept as it is, so that a series that ends resumes at its opening picture.
+If NumVueSuite < ImgDeb Then NumVueSuite = NumVueSuite - Sens
 FenPrincipal.Show()
 FenPrincipal.Focus()
 End Sub

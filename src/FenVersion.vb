@@ -291,6 +291,8 @@ Friend Class FenVersion
             ' A margin of 30 px is kept. For example, a width of 700 with X at 300 gives a text
             ' box 370 wide.
             TexteFichier.Width = Me.Width - TexteFichier.Location.X - 30
+            ' The style is set only when it changes: under Mono setting it again resizes the window,
+            ' which raises Resize again without end.
             If FormBorderStyle <> FormBorderStyle.SizableToolWindow Then FormBorderStyle = FormBorderStyle.SizableToolWindow
 
         Else
