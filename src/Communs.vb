@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-
 ''' <summary>
 ''' Paramètres du fichier ini et textes des fenêtres dans le langage choisi.
 ''' </summary>
