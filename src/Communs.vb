@@ -11,8 +11,8 @@ Private TabMsg() As String          'Lignes du fichier des messages : clé²lang
 '===========================================================================================================
 Public Sub InitialisationsDebutApplication()
 'Lit le fichier ini, ou les valeurs par défaut s'il n'existe pas encore.-
-If My.Computer.FileSystem.FileExists(My.Application.Info.AssemblyName & ".ini") Then
-    LectureIni(My.Application.Info.AssemblyName & ".ini")
+If My.Computer.FileSystem.FileExists(NomFichIni()) Then
+    LectureIni(NomFichIni())
 Else
     ParametresValeursDefaut()
 End If
@@ -51,8 +51,12 @@ Dim Txt As String = ""
 For Each Param As KeyValuePair(Of String, String) In Parametres
     Txt = Txt & Param.Key & "=" & Param.Value & vbNewLine
 Next
-My.Computer.FileSystem.WriteAllText(My.Application.Info.AssemblyName & ".ini", Txt, False)
+My.Computer.FileSystem.WriteAllText(NomFichIni(), Txt, False)
 End Sub
+'-----------------------------------------------------------------------
+Private Function NomFichIni() As String
+NomFichIni = My.Application.Info.AssemblyName & ".ini"
+End Function
 '-----------------------------------------------------------------------
 Public Sub InitialisationsLibellesApplication()
 'Lecture du fichier des messages : la première ligne donne les noms des langages.-
@@ -73,11 +77,16 @@ Next
 End Function
 '-----------------------------------------------------------------------
 Public Function RenvoieNomLangage(ByVal Num As Integer) As String
-RenvoieNomLangage = Split(TabMsg(0), "²")(Num)
+RenvoieNomLangage = NomsLangages()(Num)
+End Function
+'-----------------------------------------------------------------------
+Private Function NomsLangages() As String()
+'La première ligne du fichier des messages : un champ vide ou un titre, puis le nom de chaque langage.-
+NomsLangages = Split(TabMsg(0), "²")
 End Function
 '-----------------------------------------------------------------------
 Public Sub LectureListeLangages(ByVal Liste As ComboBox)
-Dim Noms() As String = Split(TabMsg(0), "²")
+Dim Noms() As String = NomsLangages()
 Liste.Items.Clear()
 For Z As Integer = 1 To Noms.Length - 1
     Liste.Items.Add(Noms(Z))
@@ -86,7 +95,7 @@ End Sub
 '-----------------------------------------------------------------------
 Public Sub ReperageNumLangage(ByVal Nom As String)
 'Le langage choisi dans la liste devient le langage actuel, gardé dans le fichier ini.-
-NumLangage = Array.IndexOf(Split(TabMsg(0), "²"), Nom)
+NumLangage = Array.IndexOf(NomsLangages(), Nom)
 EcritInit("Langage", CStr(NumLangage))
 End Sub
 End Module

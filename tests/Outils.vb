@@ -1,5 +1,3 @@
-Imports System.Runtime.CompilerServices
-
 ' Les fenêtres sont les instances par défaut du programme : les tests ne tournent pas en parallèle.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
