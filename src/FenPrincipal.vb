@@ -129,7 +129,11 @@ Friend Class FenPrincipal
     Private Sub FenDimUniv_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Initialisations()     'Initialisations 
         ' The version window opens at start only when the ini key "Démarrage" holds "VersionDem".
-        If LitInit("Démarrage") = "VersionDem" Then FenVersion.ShowDialog()
+        ' As after the version button, the window is then reloaded from the settings chosen there.
+        If LitInit("Démarrage") = "VersionDem" Then
+            FenVersion.ShowDialog()
+            Initialisations()
+        End If
     End Sub
 
     Private Sub Initialisations()
@@ -259,7 +263,7 @@ Friend Class FenPrincipal
     End Sub
 
     ''' <summary>
-    ''' Needs 29 lines of 7 "²"-separated fields. The close handler writes TabUnit back to the same
+    ''' Needs 29 lines of 7 "²"-separated fields. SauvegardeParam writes TabUnit back to the same
     ''' file in the same 29 by 7 layout, so both loops must change together.
     ''' </summary>
     Private Sub LectureFichUnit()        'Lecture du fichier contenant les unites
@@ -289,18 +293,6 @@ Friend Class FenPrincipal
     Private Sub FenPrincipal_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnQuitter.Click, Me.FormClosed
         SauvegardeParam()
         SauvegardeParametresIni()
-        Dim txt = ""
-
-        For i As Integer = 0 To 28
-
-            Dim txtu = TabUnit(0, i)
-            For e As Integer = 1 To 6
-                txtu = txtu & "²" & TabUnit(e, i)
-            Next
-            txt = txt & txtu & vbNewLine
-        Next
-
-        My.Computer.FileSystem.WriteAllText(My.Application.Info.AssemblyName & "_uni.txt", txt, False)
         End
 
     End Sub
@@ -340,13 +332,25 @@ Friend Class FenPrincipal
         EcritInit("NumVueSuite", CStr(NumVueSuite))
         EcritInit("ModeRegle", CStr(ModeRegle))
         ' Every unit in the two lists is re-marked so that column 2 of TabUnit matches the lists
-        ' before the close handler writes TabUnit back to the unit file.
+        ' before TabUnit is written back to the unit file, which Initialisations reads again.
         For i As Integer = 0 To Me.LstUnitOui.Items.Count - 1
             Marque(Me.LstUnitOui.Items(i).ToString, "1")
         Next
         For i As Integer = 0 To Me.LstUnitNon.Items.Count - 1
             Marque(Me.LstUnitNon.Items(i).ToString, "0")
         Next
+        Dim txt = ""
+
+        For i As Integer = 0 To 28
+
+            Dim txtu = TabUnit(0, i)
+            For e As Integer = 1 To 6
+                txtu = txtu & "²" & TabUnit(e, i)
+            Next
+            txt = txt & txtu & vbNewLine
+        Next
+
+        My.Computer.FileSystem.WriteAllText(My.Application.Info.AssemblyName & "_uni.txt", txt, False)
         EcritInit("Langage", CStr(NumLangage))
     End Sub
 

@@ -15,4 +15,19 @@ Public Class DemarrageTests
         Assert.Equal({"mètre", "kilomètre", "millimètre", "nanomètre", "unité astronomique", "année-lumière"}, Fen.LstUnitOui.Items.Cast(Of String)())
         Assert.Equal(23, Fen.LstUnitNon.Items.Count)
     End Sub
+
+    <Fact>
+    Sub LeLangageChoisiDansLaFenetreDesVersionsDuDemarrageGagneLaFenetrePrincipale()
+        FenChargee()
+        EcritInit("Démarrage", "VersionDem")
+        SauvegardeParametresIni()
+        AuProchainAPropos(Sub(Version) Version.LstLangages.SelectedIndex = 1)
+        Dim Fen = Redemarrage()
+
+        Assert.Equal("Start", Fen.BtnDemarrer.Text)
+        Assert.Contains("light-year", Fen.LstUnitOui.Items.Cast(Of String)())
+        AuProchainAPropos()
+        Fen.BtnVersion.PerformClick()       ' Sauvegarde des choix, comme Quitter
+        Assert.Equal("metre", Fen.UnitRef.Text)
+    End Sub
 End Class

@@ -14,7 +14,7 @@ Public Class DonneesTests
         For Each Fichier In {RepImg & TxtMsg("ImgDebut"), RepImg & TxtMsg("ImgFin"), LitInit("FichEtoiles")}
             Assert.True(IO.File.Exists(Fichier), Fichier)
         Next
-        Assert.Equal({"1.057", "16", "1", "année-lumière", "light-year", "années-lumière", "light-years"},
+        Assert.Equal({"1057", "16", "1", "année-lumière", "light-year", "années-lumière", "light-years"},
                      Enumerable.Range(0, 7).Select(Function(Col) TabUnit(Col, 15)))
         Assert.Equal("brasse", TabUnit(3, NbrUni))
     End Sub

@@ -119,6 +119,31 @@ Public Class SerieTests
         Fen.BtnMoins.PerformClick()
         Assert.Contains("mètre", Fen.LstUnitNon.Items.Cast(Of String)())
         Assert.Equal("0", TabUnit(2, 0))
+
+        Dim Affichees = Fen.LstUnitOui.Items.Cast(Of String)().ToArray()
+        AuProchainAPropos()
+        Fen.BtnVersion.PerformClick()       ' Initialisations relit les fichiers
+        Assert.Equal(Affichees, Fen.LstUnitOui.Items.Cast(Of String)())
+        Assert.Equal(Affichees, Redemarrage().LstUnitOui.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Sub LesUnitesSeLisentDansToutesLesCultures()
+        Demarre()
+        NumVueSuite = 0
+        Dim Origine = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Colonnes As New List(Of String())
+        Try
+            For Each Culture In {"fr-FR", ""}
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(Culture)
+                AfficheImg()
+                Colonnes.Add(FenImg().Puiss.Select(Function(Puiss) Puiss.Text.Replace(",", ".")).ToArray())
+                Assert.Equal(Format(6.685, "0.00 ") & "x 10-12", FenImg().Puiss(4).Text)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Origine
+        End Try
+        Assert.Equal(Colonnes(1), Colonnes(0))
     End Sub
 
     <Fact>
