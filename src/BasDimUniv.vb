@@ -78,10 +78,14 @@ Dim ActPrinc As FenPrincipal = FenPrincipal
                     Catch
                     End Try
                 Case 72 ' code de la touche H pour diminuer le corps du typo des unitées
+                    ' ChargeUnites builds a font two points smaller, which throws first: the Catch
+                    ' then puts the previous size back.
+                    Dim PoliceU As Font = .ExempleU.Font
                     Try
                         .ExempleU.Font = New Font(.ExempleU.Font.FontFamily, .ExempleU.Font.Size - 1, .ExempleU.Font.Style)
                         Call ChargeUnites()
                     Catch
+                        .ExempleU.Font = PoliceU
                     End Try
                 Case Else
             End Select
@@ -98,7 +102,8 @@ Private Sub InvTextes()
         Else
             ' During splash views the checkbox still flips, but the text only appears on the next
             ' real view.
-            If NumVueSuite < ImgDeb Then
+            ' The title is shown on real views only: NumVueSuite already holds the next view.
+            If FenImage.Titre.Visible Then
                 .Visible = True
             End If
             FenPrincipal.ChkTextes.Checked = True
@@ -117,7 +122,7 @@ Dim Z As Integer
             Next
             .ChkUnites.Checked = False
         Else
-            If NumVueSuite < ImgDeb Then
+            If FenImage.Titre.Visible Then
                 For Z = 0 To FenImage.Unites.Length - 1
                     FenImage.Unites(Z).Visible = True
                     FenImage.Puiss(Z).Visible = True
@@ -132,6 +137,9 @@ Public Sub AfficheImg()
 Dim Z As Integer
 With FenImage
     If NumVueSuite < ImgDeb Then
+        ' Each picture that is replaced is released, so that memory and file locks do not pile up
+        ' over a looping series.
+        If .BackgroundImage IsNot Nothing Then .BackgroundImage.Dispose()
         .BackgroundImage = Nothing
         ' Heights are reset before the Barre routines, whose Top positions are computed from these
         ' heights.
@@ -206,6 +214,7 @@ With FenImage
             Next
         End If
         ' A missing image file leaves the picture empty instead of stopping the series.
+        If .ImgAff.Image IsNot Nothing Then .ImgAff.Image.Dispose()
         If My.Computer.FileSystem.FileExists(RepImg & RechValImg(NumVueSuite, 2)) Then
             .ImgAff.Image = Image.FromFile(RepImg & RechValImg(NumVueSuite, 2))
         Else
@@ -232,6 +241,7 @@ With FenImage
         .ImgAff.Width = .ImgAff.Height
         .ImgAff.Top = (.Height - .ImgAff.Height) / 2
         .ImgAff.Left = (.Width - .ImgAff.Width) / 2
+        If .ImgAff.Image IsNot Nothing Then .ImgAff.Image.Dispose()
         If NumVueSuite = ImgDeb Then
             .ImgAff.Image = Image.FromFile(RepImg & TxtMsg("ImgDebut"))
         Else
@@ -239,6 +249,7 @@ With FenImage
         End If
         ' Every splash resets the normal delay, so each series starts in its slow phase.
         .Temporisation.Interval = CInt(FenPrincipal.Delai.Text) * 1000
+        If .BackgroundImage IsNot Nothing Then .BackgroundImage.Dispose()
         .BackgroundImage = Image.FromFile(LitInit("FichEtoiles"))
     End If
 End With

@@ -2,6 +2,7 @@ Partial Friend Class FenImage
 #Region "Propriétés"
     Public Unites As RichTextBox()
     Public Puiss As RichTextBox()
+    Private CurseurMasque As Boolean
 #End Region
 
 #Region "Evènements"
@@ -154,16 +155,19 @@ Partial Friend Class FenImage
     ByVal e As EventArgs) _
         Handles ImgAff.MouseEnter
 
-        ' Hide and Show are counted, so each enter must be matched by a leave.
+        ' Hide and Show are counted, so each enter must be matched by a leave, or by the close of
+        ' the window when it comes first, as with Escape.
         Cursor.Hide()
+        CurseurMasque = True
     End Sub
 
     Private Sub ImgAff_MouseLeave(
     ByVal sender As Object,
     ByVal e As EventArgs) _
-        Handles ImgAff.MouseLeave
+        Handles ImgAff.MouseLeave, MyBase.FormClosed
 
-        Cursor.Show()
+        If CurseurMasque Then Cursor.Show()
+        CurseurMasque = False
     End Sub
 #End Region
 

@@ -229,9 +229,9 @@ Friend Class FenPrincipal
         Dim TabTxt() As String
         Dim Elmt() As String
 
-        ' The file is read as UTF-7 from a path relative to the current directory, so the "²" and
-        ' "§" marks must be stored in that encoding.
-        SaisieTxt = My.Computer.FileSystem.ReadAllText(My.Application.Info.AssemblyName & ".txt", System.Text.Encoding.UTF7)
+        ' The file is read as UTF-8, like the other text files, from a path relative to the current
+        ' directory.
+        SaisieTxt = My.Computer.FileSystem.ReadAllText(My.Application.Info.AssemblyName & ".txt", System.Text.Encoding.UTF8)
 
         ' Lines must end in CR LF. A file with bare LF splits into a single line.
         TabTxt = Split(SaisieTxt, vbNewLine)
@@ -273,7 +273,7 @@ Friend Class FenPrincipal
         Dim TabTxt() As String
         Dim Elmt() As String
 
-        SaisieUni = My.Computer.FileSystem.ReadAllText(NomProg, System.Text.Encoding.UTF7)
+        SaisieUni = My.Computer.FileSystem.ReadAllText(NomProg, System.Text.Encoding.UTF8)
 
         TabTxt = Split(SaisieUni, vbNewLine)
 

@@ -167,9 +167,8 @@ Friend Class FenVersion
 
             ' Ouverture du fichier
             Try
-                ' The file is read as UTF-7. Files in another encoding will show altered
-                ' characters. A read error leaves the text empty.
-                TexteFichier.Text = My.Computer.FileSystem.ReadAllText(My.Application.Info.AssemblyName & "_" & Mid(RenvoieNomLangage(NumLangage), 1, 2) & Fichier, System.Text.Encoding.UTF7)
+                ' The file is read as UTF-8. A read error leaves the text empty.
+                TexteFichier.Text = My.Computer.FileSystem.ReadAllText(My.Application.Info.AssemblyName & "_" & Mid(RenvoieNomLangage(NumLangage), 1, 2) & Fichier, System.Text.Encoding.UTF8)
 
                 ' Si le fichier n'existe pas, on donne une valeur rien à la chaine
             Catch

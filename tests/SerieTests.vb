@@ -82,6 +82,9 @@ Public Class SerieTests
         ActionTouches(Keys.T)
         Assert.False(FenImg().TexteImg.Visible)
         Assert.False(Fen.ChkTextes.Checked)
+        Fen.ExempleU.Font = New Drawing.Font(Fen.ExempleU.Font.FontFamily, 3)
+        ActionTouches(Keys.H)               ' Les exposants passeraient à 0 point : la taille reste
+        Assert.Equal(3, Fen.ExempleU.Font.Size)
 
         ActionTouches(Keys.Escape)
         Assert.True(Fen.Visible)
