@@ -17,7 +17,7 @@ Friend Class FenPrincipal
         FenImage.Focus()
     End Sub
 
-    Private Sub Delai_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Delai.SelectedValueChanged
+    Private Sub Delai_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Delai.SelectedValueChanged
         ' Delai holds whole seconds and Interval takes milliseconds: "15" gives 15000. CInt of an
         ' empty Text raises an exception.
         FenImage.Temporisation.Interval = CInt(Delai.Text) * 1000
@@ -126,7 +126,7 @@ Friend Class FenPrincipal
         Initialisations()
     End Sub
 
-    Private Sub FenDimUniv_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub FenPrincipal_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Initialisations()     'Initialisations 
         ' The version window opens at start only when the ini key "Démarrage" holds "VersionDem".
         ' As after the version button, the window is then reloaded from the settings chosen there.
@@ -384,21 +384,21 @@ Friend Class FenPrincipal
 
     ''' <summary>
     ''' Codes run clockwise from the top: 1 haut, 2 droite, 3 bas, 4 gauche, matching the Select in
-    ''' Initialisations. The handler names do not follow these codes.
+    ''' Initialisations.
     ''' </summary>
-    Private Sub OptRegle1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleHaut.CheckedChanged
+    Private Sub OptRegleHaut_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleHaut.CheckedChanged
         ModeRegle = 1
     End Sub
 
-    Private Sub OptRegle4_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleDroite.CheckedChanged
+    Private Sub OptRegleDroite_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleDroite.CheckedChanged
         ModeRegle = 2
     End Sub
 
-    Private Sub OptRegle3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleBas.CheckedChanged
+    Private Sub OptRegleBas_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleBas.CheckedChanged
         ModeRegle = 3
     End Sub
 
-    Private Sub OptRegle2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleGauche.CheckedChanged
+    Private Sub OptRegleGauche_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptRegleGauche.CheckedChanged
         ModeRegle = 4
     End Sub
 
@@ -406,7 +406,7 @@ Friend Class FenPrincipal
     ''' Bound to Click, not CheckedChanged, so the assignments in Initialisations do not run it.
     ''' Libelles and InfoBulles set the same caption and tooltip on that path.
     ''' </summary>
-    Private Sub OptSuite_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptSuiteCont.Click, OptSuiteDem.Click
+    Private Sub OptSuite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptSuiteCont.Click, OptSuiteDem.Click
         If OptSuiteDem.Checked Then
             BtnDemarrer.Text = TxtMsg("BtnDemarrer")
             ToolTip.SetToolTip(BtnDemarrer, TxtMsg("IB_BtnDemarrer"))
@@ -417,12 +417,12 @@ Friend Class FenPrincipal
     End Sub
 
     Private Sub Marque(ByVal Unite As String, ByVal Selection As String)
-        Dim Fic As Integer
+        Dim Ligne As Integer
         ' With -1 as last argument the result is used as the TabUnit row. Column 2 gets "1" from
         ' BtnPlus and "0" from BtnMoins, the same values SauvegardeParam uses for LstUnitOui and
         ' LstUnitNon.
-        Fic = RechValUni(Unite, NumLangage + 2, -1)
-        TabUnit(2, Fic) = Selection
+        Ligne = RechValUni(Unite, NumLangage + 2, -1)
+        TabUnit(2, Ligne) = Selection
     End Sub
 
     Private Sub UnitRef_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles UnitRef.SelectedIndexChanged
