@@ -186,7 +186,7 @@ With FenImage
                 .Titre.Left = 0
             Case 4          'Règle à gauche
                 .GBRegle.Left = 0
-                .Marque0.Left = NbrUni
+                .Marque0.Left = 28
                 .Regle.Left = 3
                 Call BarreVerticale()
                 'Image

@@ -60,10 +60,10 @@ Partial Friend Class FenImage
     ByVal e As System.EventArgs) _
         Handles MyBase.Load
         Dim Ecart As Integer
-        ' The slider range comes from TxtImg(0, 0) to TxtImg(0, 43), and the end labels below show
-        ' the same two values.
+        ' The slider range comes from TxtImg(0, 0) to TxtImg(0, NbrImg), and the end labels
+        ' below show the same two values.
         Regle.Minimum = TxtImg(0, 0)
-        Regle.Maximum = TxtImg(0, 43)
+        Regle.Maximum = TxtImg(0, NbrImg)
         MarqueMax.Text = Regle.Maximum.ToString
         MarqueMin.Text = Regle.Minimum.ToString
 

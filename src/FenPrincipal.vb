@@ -9,9 +9,9 @@ Friend Class FenPrincipal
         FenImage.Show()
         ' PuissUnitRef and NumVueSuite are assigned before AfficheImg and VueSuivante are called.
         ' Keep that order if either depends on them.
-        PuissUnitRef = CInt(RechValUni(UnitRef.Text, Communs.NumLangage + 2, 1))
+        PuissUnitRef = CInt(RechValUni(UnitRef.Text, NumLangage + 2, 1))
         ' When continuing, NumVueSuite keeps the value read from the ini file.
-        If OptSuiteDem.Checked Then NumVueSuite = 900
+        If OptSuiteDem.Checked Then NumVueSuite = ImgDeb
         AfficheImg()
         VueSuivante()
         FenImage.Focus()
@@ -236,7 +236,7 @@ Friend Class FenPrincipal
         ' Lines must end in CR LF. A file with bare LF splits into a single line.
         TabTxt = Split(SaisieTxt, vbNewLine)
 
-        For i As Integer = 0 To 43
+        For i As Integer = 0 To NbrImg
 
             Elmt = Split(TabTxt(i), "²")
 
@@ -277,7 +277,7 @@ Friend Class FenPrincipal
 
         TabTxt = Split(SaisieUni, vbNewLine)
 
-        For i As Integer = 0 To 28
+        For i As Integer = 0 To NbrUni
 
             Elmt = Split(TabTxt(i), "²")
 
@@ -341,7 +341,7 @@ Friend Class FenPrincipal
         Next
         Dim txt = ""
 
-        For i As Integer = 0 To 28
+        For i As Integer = 0 To NbrUni
 
             Dim txtu = TabUnit(0, i)
             For e As Integer = 1 To 6
