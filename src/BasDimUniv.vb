@@ -1,4 +1,4 @@
-Imports System.windows.forms
+Imports System.Windows.Forms
 Imports System.Drawing
 
 ''' <summary>
@@ -46,8 +46,7 @@ Public LargUnit As Integer          'Largeur occupée par la liste des unités d
 Public HautUnit As Integer          'Hauteur d'une ligne des listes d'unités dans la zone du titre
 '===========================================================================================================
 Public Sub ActionTouches(ByVal Code As Integer)
-Dim ActPrinc As FenPrincipal = FenPrincipal
-    With ActPrinc
+    With FenPrincipal
         ' Nothing here reacts, not even Escape, unless ChkManu is checked.
         If .ChkManu.Checked Then
             Select Case Code
@@ -367,7 +366,7 @@ For Z = 0 To FenImage.Unites.Length - 1
         FenImage.Puiss(Z).SelectionCharOffset = 0
         ' The mantissa is the unit's column 0 value divided by the reference unit's column 0
         ' value. It is formatted with the current culture's decimal separator.
-        FenImage.Puiss(Z).SelectedText = Format(CDbl(TabUnit(0, ValUnit)) / CDbl(RechValUni(FenPrincipal.UnitRef.Text, (NumLangage + 2), 0)), "0.00 ") & "x 10"
+        FenImage.Puiss(Z).SelectedText = Format(CDbl(TabUnit(0, ValUnit)) / CDbl(RechValUni(FenPrincipal.UnitRef.Text, NumLangage + 2, 0)), "0.00 ") & "x 10"
         FenImage.Puiss(Z).SelectionFont = PolUnites
         ' The exponent is raised by the point size of the smaller font and uses that font, so it
         ' reads as a superscript after "x 10".
@@ -697,7 +696,7 @@ Public Sub ActionSouris(ByVal ClicSouris As MouseEventArgs)
 'Défini les actions propres aux clics de la souris
 If FenPrincipal.ChkManu.Checked Then
     Select Case ClicSouris.Button  'MouseButtons Choix du type de clic, variable : ClicSouris
-        Case Windows.Forms.MouseButtons.Left
+        Case MouseButtons.Left
             Call AfficheImg()
             Call VueSuivante()
         Case MouseButtons.Right
@@ -709,12 +708,13 @@ End If
 End Sub
 '----------------------------------------------------------------------------
 Public Sub Retour()
-Dim InvRegle As TrackBar = FenImage.Regle
-If Sens = 1 Then
-    ' Moves the ruler one step against the current direction, clamped to its range.
-    If InvRegle.Value > InvRegle.Minimum Then InvRegle.Value -= 1
-Else
-    If InvRegle.Value < InvRegle.Maximum Then InvRegle.Value += 1
-End If
+With FenImage.Regle
+    If Sens = 1 Then
+        ' Moves the ruler one step against the current direction, clamped to its range.
+        If .Value > .Minimum Then .Value -= 1
+    Else
+        If .Value < .Maximum Then .Value += 1
+    End If
+End With
 End Sub
 End Module

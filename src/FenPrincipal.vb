@@ -154,17 +154,17 @@ Friend Class FenPrincipal
 
         ' Sizes are saved as CStr of a Single and reloaded through CInt, so a 9.75 point font
         ' comes back as 10. Style is the FontStyle flag value, e.g. Bold plus Italic is 3.
-        ExempleT.Font = New System.Drawing.Font(CStr(LitInit("TextesFont")), CInt(LitInit("TextesSize")), CType(CInt(LitInit("TextesStyle")), System.Drawing.FontStyle))
+        ExempleT.Font = New System.Drawing.Font(LitInit("TextesFont"), CInt(LitInit("TextesSize")), CType(CInt(LitInit("TextesStyle")), System.Drawing.FontStyle))
         ' Colours round-trip as OLE integers through ColorTranslator. A system colour such as
         ' Control is stored as its system-colour code rather than as RGB.
         ExempleT.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(LitInit("TextesColor")))
         ExempleT.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(LitInit("TextesBack")))
 
-        ExempleH.Font = New System.Drawing.Font(CStr(LitInit("TitreFont")), CInt(LitInit("TitreSize")), CType(CInt(LitInit("TitreStyle")), System.Drawing.FontStyle))
+        ExempleH.Font = New System.Drawing.Font(LitInit("TitreFont"), CInt(LitInit("TitreSize")), CType(CInt(LitInit("TitreStyle")), System.Drawing.FontStyle))
         ExempleH.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(LitInit("TitreColor")))
         ExempleH.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(LitInit("TitreBack")))
 
-        ExempleU.Font = New System.Drawing.Font(CStr(LitInit("UnitesFont")), CInt(LitInit("UnitesSize")), CType(CInt(LitInit("UnitesStyle")), System.Drawing.FontStyle))
+        ExempleU.Font = New System.Drawing.Font(LitInit("UnitesFont"), CInt(LitInit("UnitesSize")), CType(CInt(LitInit("UnitesStyle")), System.Drawing.FontStyle))
         ExempleU.ForeColor = System.Drawing.ColorTranslator.FromOle(CInt(LitInit("UnitesColor")))
         ExempleU.BackColor = System.Drawing.ColorTranslator.FromOle(CInt(LitInit("UnitesBack")))
 
@@ -268,12 +268,11 @@ Friend Class FenPrincipal
     ''' </summary>
     Private Sub LectureFichUnit()        'Lecture du fichier contenant les unites
 
-        Dim NomProg = My.Application.Info.AssemblyName & "_uni.txt"
         Dim SaisieUni As String
         Dim TabTxt() As String
         Dim Elmt() As String
 
-        SaisieUni = My.Computer.FileSystem.ReadAllText(NomProg, System.Text.Encoding.UTF8)
+        SaisieUni = My.Computer.FileSystem.ReadAllText(My.Application.Info.AssemblyName & "_uni.txt", System.Text.Encoding.UTF8)
 
         TabTxt = Split(SaisieUni, vbNewLine)
 
@@ -306,20 +305,20 @@ Friend Class FenPrincipal
         EcritInit("ChkBoucle", ChkBoucle.Checked.ToString)
         EcritInit("InfoBulles", ToolTip.Active.ToString)
 
-        EcritInit("TextesFont", CStr(ExempleT.Font.Name))
+        EcritInit("TextesFont", ExempleT.Font.Name)
         EcritInit("TextesSize", CStr(ExempleT.Font.Size))
         EcritInit("TextesStyle", CStr(CInt(ExempleT.Font.Style)))
         EcritInit("TextesColor", CStr(System.Drawing.ColorTranslator.ToOle(ExempleT.ForeColor)))
         EcritInit("TextesBack", CStr(System.Drawing.ColorTranslator.ToOle(ExempleT.BackColor)))
 
-        EcritInit("TitreFont", CStr(ExempleH.Font.Name))
+        EcritInit("TitreFont", ExempleH.Font.Name)
         EcritInit("TitreSize", CStr(ExempleH.Font.Size))
         EcritInit("TitreStyle", CStr(CInt(ExempleH.Font.Style)))
         EcritInit("TitreColor", CStr(System.Drawing.ColorTranslator.ToOle(ExempleH.ForeColor)))
         EcritInit("TitreBack", CStr(System.Drawing.ColorTranslator.ToOle(ExempleH.BackColor)))
 
 
-        EcritInit("UnitesFont", CStr(ExempleU.Font.Name))
+        EcritInit("UnitesFont", ExempleU.Font.Name)
         EcritInit("UnitesSize", CStr(ExempleU.Font.Size))
         EcritInit("UnitesStyle", CStr(CInt(ExempleU.Font.Style)))
         EcritInit("UnitesColor", CStr(System.Drawing.ColorTranslator.ToOle(ExempleU.ForeColor)))
