@@ -347,31 +347,31 @@ End With
 End Sub
 '-----------------------------------------------------------------------
 Public Sub ChargeUnites()
-Dim X As String
-Dim ValUnit As Integer
+Dim Exposant As String
+Dim ValPos As Integer
 Dim Z As Integer
 Dim PolUnites As New Font(FenPrincipal.ExempleU.Font.Name, FenPrincipal.ExempleU.Font.Size - 2, FenPrincipal.ExempleU.Font.Style)
 For Z = 0 To FenImage.Unites.Length - 1
     ' Indexes LstUnitOui by position, so the list must hold at least as many items as there are
     ' Unites boxes.
-    ValUnit = CInt(RechValUni(FenPrincipal.LstUnitOui.Items(Z).ToString, NumLangage + 2, -1))
+    ValPos = CInt(RechValUni(FenPrincipal.LstUnitOui.Items(Z).ToString, NumLangage + 2, -1))
     ' Units whose name is missing from the current language column get "999" (= ImgSuite) and are
     ' skipped. Their Puiss and Unites boxes keep their previous text.
-    If ValUnit <> ImgSuite Then
+    If ValPos <> ImgSuite Then
         ' The exponent is the view number minus the unit's power in column 1. Example: view 5,
         ' unit power 3 gives 10 to the 2.
-        X = (NumVueSuite - CType(TabUnit(1, ValUnit), Integer)).ToString
+        Exposant = (NumVueSuite - CType(TabUnit(1, ValPos), Integer)).ToString
         FenImage.Puiss(Z).Clear()
         FenImage.Puiss(Z).SelectionFont = FenPrincipal.ExempleU.Font
         FenImage.Puiss(Z).SelectionCharOffset = 0
         ' The mantissa is the unit's column 0 value divided by the reference unit's column 0
         ' value. It is formatted with the current culture's decimal separator.
-        FenImage.Puiss(Z).SelectedText = Format(CDbl(TabUnit(0, ValUnit)) / CDbl(RechValUni(FenPrincipal.UnitRef.Text, NumLangage + 2, 0)), "0.00 ") & "x 10"
+        FenImage.Puiss(Z).SelectedText = Format(CDbl(TabUnit(0, ValPos)) / CDbl(RechValUni(FenPrincipal.UnitRef.Text, NumLangage + 2, 0)), "0.00 ") & "x 10"
         FenImage.Puiss(Z).SelectionFont = PolUnites
         ' The exponent is raised by the point size of the smaller font and uses that font, so it
         ' reads as a superscript after "x 10".
         FenImage.Puiss(Z).SelectionCharOffset = PolUnites.SizeInPoints
-        FenImage.Puiss(Z).SelectedText = X
+        FenImage.Puiss(Z).SelectedText = Exposant
         FenImage.Unites(Z).Clear()
         FenImage.Unites(Z).SelectionFont = PolUnites
         FenImage.Unites(Z).SelectionCharOffset = PolUnites.SizeInPoints

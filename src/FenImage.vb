@@ -12,24 +12,24 @@ Partial Friend Class FenImage
         Handles MyBase.Paint
 
         Dim TailleExpression As SizeF
-        Dim Ecart As Integer
+        Dim Z As Integer
         HautUnit = 0
         LargPuis = 0
         LargUnit = 0
 
         Try
-            For Ecart = 0 To FenPrincipal.LstUnitOui.Items.Count - 1
+            For Z = 0 To FenPrincipal.LstUnitOui.Items.Count - 1
                 ' The measured width includes a leading non-breaking space.
                 TailleExpression = e.Graphics.MeasureString(
-                ChrW(160) & FenPrincipal.LstUnitOui.Items(Ecart).ToString,
+                ChrW(160) & FenPrincipal.LstUnitOui.Items(Z).ToString,
                 FenPrincipal.ExempleU.Font)
                 If TailleExpression.Width > LargUnit Then
                     LargUnit = TailleExpression.Width
                 End If
             Next
-            For Ecart = 0 To Puiss.Length - 1
+            For Z = 0 To Puiss.Length - 1
                 TailleExpression = e.Graphics.MeasureString(
-                Puiss(Ecart).Text,
+                Puiss(Z).Text,
                 FenPrincipal.ExempleU.Font)
                 If TailleExpression.Width > LargPuis Then LargPuis = TailleExpression.Width
                 If TailleExpression.Height > HautUnit Then HautUnit = TailleExpression.Height
@@ -59,7 +59,7 @@ Partial Friend Class FenImage
     ByVal sender As Object,
     ByVal e As System.EventArgs) _
         Handles MyBase.Load
-        Dim Ecart As Integer
+        Dim Z As Integer
         ' The slider range comes from TxtImg(0, 0) to TxtImg(0, NbrImg), and the end labels
         ' below show the same two values.
         Regle.Minimum = TxtImg(0, 0)
@@ -72,17 +72,17 @@ Partial Friend Class FenImage
         ReDim Unites(FenPrincipal.LstUnitOui.Items.Count - 1)
         ReDim Puiss(FenPrincipal.LstUnitOui.Items.Count - 1)
 
-        For Ecart = 0 To FenPrincipal.LstUnitOui.Items.Count - 1
-            Unites(Ecart) = New RichTextBox
+        For Z = 0 To FenPrincipal.LstUnitOui.Items.Count - 1
+            Unites(Z) = New RichTextBox
             ' The box is added to Controls before FormatControl, so its BringToFront puts it above
             ' the designer controls.
-            Controls.Add(Unites(Ecart))
-            Unites(Ecart).Name = "Unite" & Trim(Str(Ecart))
-            FormatControl(Unites(Ecart))
-            Puiss(Ecart) = New RichTextBox
-            Controls.Add(Puiss(Ecart))
-            Puiss(Ecart).Name = "Puiss" & Trim(Str(Ecart))
-            FormatControl(Puiss(Ecart))
+            Controls.Add(Unites(Z))
+            Unites(Z).Name = "Unite" & Trim(Str(Z))
+            FormatControl(Unites(Z))
+            Puiss(Z) = New RichTextBox
+            Controls.Add(Puiss(Z))
+            Puiss(Z).Name = "Puiss" & Trim(Str(Z))
+            FormatControl(Puiss(Z))
         Next
 
         Temporisation.Interval = LitInit("DelaiActuel")

@@ -342,11 +342,11 @@ Friend Class FenPrincipal
 
         For i As Integer = 0 To NbrUni
 
-            Dim txtu = TabUnit(0, i)
+            Dim Ligne = TabUnit(0, i)
             For e As Integer = 1 To 6
-                txtu = txtu & "²" & TabUnit(e, i)
+                Ligne = Ligne & "²" & TabUnit(e, i)
             Next
-            txt = txt & txtu & vbNewLine
+            txt = txt & Ligne & vbNewLine
         Next
 
         My.Computer.FileSystem.WriteAllText(My.Application.Info.AssemblyName & "_uni.txt", txt, False)
